@@ -456,7 +456,7 @@ Friend Class clsCorpseDiagnosis
         Dim strSQL As String = ""
         checkDataExists = False
 
-        If dbOpen() = False Then
+        If mblnDbControlFlg = False AndAlso dbOpen() = False Then
             Exit Function
         End If
 
@@ -476,7 +476,7 @@ Friend Class clsCorpseDiagnosis
 
         End If
 
-        If dbClose() = False Then
+        If mblnDbControlFlg = False AndAlso dbClose() = False Then
             Exit Function
         End If
     End Function

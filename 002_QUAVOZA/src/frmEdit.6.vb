@@ -604,7 +604,7 @@ ExitFunction:
             .strInputData = strInputDataXml                     ' 入力データ
 
             '一覧表示に必要なデータ
-            .strOdmData = strOdmData.Replace("'", "''")         ' ODMデータ
+            .strOdmData = strOdmData                            ' ODMデータ
             ' An untouched date field is stored as an empty string rather than a formatted date.
             If mtxtDiagnosisDate.MaskedTextProvider.AssignedEditPositionCount = 0 Then
                 .strDiagnosisDate = ""                          ' 検案年月日

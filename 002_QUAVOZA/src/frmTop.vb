@@ -778,9 +778,7 @@ Public Class frmTop
                     objCorpse.blnSendFlg = False
                     objCorpse.strSaveDate = Format(DateTime.Now, "yyyyMMddHHmmss")
                     objCorpse.strInputData = strXmlInputData
-                    ' Only the ODM XML has its single quotes doubled before saving. The input XML
-                    ' is stored exactly as generated.
-                    objCorpse.strOdmData = strXmlOdmData.Replace("'", "''")
+                    objCorpse.strOdmData = strXmlOdmData
                     ' The diagnosis date is completed to a full 8-digit yyyyMMdd value or left
                     ' empty. The Excel export later takes its month from characters 4 and 5 of
                     ' this value.

@@ -1,0 +1,116 @@
+Imports System.Reflection
+Imports System.Xml
+
+''' <summary>
+''' The program reads everything from Application.StartupPath. Under Mono that is the folder of the
+''' test host for the whole run, so tests run one at a time: each copies the program's shipped
+''' files there, starts from a fresh database, config and outbox, and removes them at its end.
+''' Message boxes and modal dialogs are answered by a timer, and their texts kept.
+''' </summary>
+<CollectionDefinition("program", DisableParallelization:=True)>
+Public Class ProgramCollection
+End Class
+
+<Collection("program")>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Private Shared ReadOnly ShippedFiles() As String = {common.cQuavozaConfFile, "hoigaku.sql", common.cExcelFile_Judge, common.cExcelFile_Input}
+    Protected ReadOnly Folder As String = Application.StartupPath
+    ''' <summary>Texts of the message boxes shown, in order.</summary>
+    Protected ReadOnly Messages As New List(Of String)
+    ''' <summary>Answers for the next message boxes and dialogs, in order; when empty, Yes.</summary>
+    Protected ReadOnly Answers As New Queue(Of DialogResult)
+    Private WithEvents mobjTimer As New Timer With {.Interval = 50}
+    Private mobjServer As RegistryServer.RegistryServer
+
+    Protected Sub New()
+        cleanFolder()
+        Dim strSource As String = AppDomain.CurrentDomain.BaseDirectory
+        For Each strFile As String In ShippedFiles
+            File.Copy(Path.Combine(strSource, strFile), Path.Combine(Folder, strFile), True)
+        Next
+        common.gstrSoapUser = "tester"
+        common.gstrSoapPass = "secret"
+        mobjTimer.Start()
+    End Sub
+
+    Private Sub cleanFolder()
+        For Each strFile As String In ShippedFiles.Concat({common.cDataMdbFile})
+            If File.Exists(Path.Combine(Folder, strFile)) Then File.Delete(Path.Combine(Folder, strFile))
+        Next
+        If Directory.Exists(Path.Combine(Folder, "odm")) Then Directory.Delete(Path.Combine(Folder, "odm"), True)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mobjTimer.Stop()
+        If mobjServer IsNot Nothing Then mobjServer.Stop()
+        For Each objForm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            objForm.Dispose()
+        Next
+        cleanFolder()
+    End Sub
+
+    ''' <summary>Starts the registry stand-in on a free port and points the config at it.</summary>
+    Protected Function StartRegistry() As String
+        Dim objProbe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        objProbe.Start()
+        Dim intPort As Integer = CType(objProbe.LocalEndpoint, Net.IPEndPoint).Port
+        objProbe.Stop()
+        Dim strInbox As String = Path.Combine(Path.GetTempPath(), "registry" & intPort)
+        mobjServer = New RegistryServer.RegistryServer(intPort, "tester", "secret", strInbox)
+        mobjServer.Start()
+        SetConfig("soap/uri", "http://127.0.0.1:" & intPort)
+        SetConfig("soap/wsdl", "http://127.0.0.1:" & intPort & "/ODM_TRANSFER/Odm.wsdl")
+        Return strInbox
+    End Function
+
+    Protected Sub StopRegistry()
+        mobjServer.Stop()
+    End Sub
+
+    Protected Sub SetConfig(ByVal strPath As String, ByVal strValue As String)
+        Dim strFile As String = Path.Combine(Folder, common.cQuavozaConfFile)
+        Dim objXml As New XmlDocument
+        objXml.Load(strFile)
+        objXml.DocumentElement.SelectSingleNode(strPath).InnerText = strValue
+        objXml.Save(strFile)
+    End Sub
+
+    ''' <summary>Runs SQL of the test's own on the program's database; a SELECT returns column v.</summary>
+    Protected Function Sql(ByVal strSQL As String) As List(Of String)
+        Dim objDb As New mdbConnection
+        Dim objRows As New List(Of String)
+        Assert.True(objDb.dbOpen(), objDb.ErrMsg)
+        If strSQL.StartsWith("SELECT") Then
+            Assert.True(objDb.executeSQL(strSQL), objDb.ErrMsg)
+            Do While objDb.dbNext()
+                objRows.Add(objDb.dbGetDbItem("v"))
+            Loop
+        Else
+            Assert.True(objDb.updateSQL(strSQL), objDb.ErrMsg)
+        End If
+        objDb.dbClose()
+        Return objRows
+    End Function
+
+    Private Sub mobjTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mobjTimer.Tick
+        For Each objForm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If objForm.Modal AndAlso objForm.Visible Then
+                Dim objField As FieldInfo = objForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Messages.Add(If(objField Is Nothing, objForm.Text, CStr(objField.GetValue(objForm))))
+                objForm.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>A private field of a form or class.</summary>
+    Protected Shared Function Member(ByVal objTarget As Object, ByVal strName As String) As Object
+        Return objTarget.GetType().GetField(strName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(objTarget)
+    End Function
+
+    ''' <summary>Calls a private method, as the screen's own events do.</summary>
+    Protected Shared Function Invoke(ByVal objTarget As Object, ByVal strName As String, ParamArray objArgs() As Object) As Object
+        Return objTarget.GetType().GetMethod(strName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(objTarget, objArgs)
+    End Function
+End Class
