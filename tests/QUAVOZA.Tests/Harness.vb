@@ -30,6 +30,9 @@ Public MustInherit Class ProgramTest
         For Each strFile As String In ShippedFiles
             File.Copy(Path.Combine(strSource, strFile), Path.Combine(Folder, strFile), True)
         Next
+        ' Mono's settings provider reads the test host's own exe config, not this assembly's, so
+        ' the value stubs/app.config gives the program is set here.
+        QUAVOZA.My.MySettings.Default("DbProviderFactory") = "QUAVOZA.Jet"
         common.gstrSoapUser = "tester"
         common.gstrSoapPass = "secret"
         mobjTimer.Start()
@@ -102,6 +105,13 @@ Public MustInherit Class ProgramTest
                 objForm.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
             End If
         Next
+    End Sub
+
+    ''' <summary>Selects one row of a grid, as a click on it does.</summary>
+    Protected Shared Sub SelectRow(ByVal objGrid As DataGridView, ByVal intRow As Integer)
+        objGrid.ClearSelection()
+        objGrid.CurrentCell = objGrid.Rows(intRow).Cells.Cast(Of DataGridViewCell).First(Function(objCell) objCell.Visible)
+        objGrid.Rows(intRow).Selected = True
     End Sub
 
     ''' <summary>A private field of a form or class.</summary>
