@@ -107,6 +107,35 @@ Public MustInherit Class ProgramTest
         Next
     End Sub
 
+    ''' <summary>
+    ''' A case as the entry screen saves it: the input XML from the program's template with the
+    ''' given values (tag, value pairs) filled in.
+    ''' </summary>
+    Friend Shared Function NewCase(ByVal strNo1 As String, ByVal strSeq As String, ByVal blnTemporary As Boolean, ParamArray strValues() As String) As clsCorpseDiagnosis.DbData
+        Dim objXml As New XmlDocument
+        objXml.LoadXml(QUAVOZA.My.Resources.Resources.input_base)
+        objXml.DocumentElement("appraisal_no1").InnerText = strNo1
+        objXml.DocumentElement("seq").InnerText = strSeq
+        ' The entry screen always fills both dates.
+        objXml.DocumentElement("diagnosis_date").InnerText = "20261201"
+        objXml.DocumentElement("print_date").InnerText = "20261201"
+        For i As Integer = 0 To strValues.Length - 1 Step 2
+            objXml.DocumentElement(strValues(i)).InnerText = strValues(i + 1)
+        Next
+        Dim objData As New clsCorpseDiagnosis.DbData
+        objData.strAppraisalNo1 = strNo1
+        objData.strAppraisalNo2 = ""
+        objData.strSeq = strSeq
+        objData.blnTemporaryFlg = blnTemporary
+        objData.strSaveDate = "20261201093000"
+        objData.strInputData = objXml.OuterXml
+        objData.strOdmData = If(blnTemporary, "", "<ODM>" & strNo1 & "</ODM>")
+        objData.strDiagnosisDate = objXml.DocumentElement("diagnosis_date").InnerText
+        objData.strDoctorCode = "001"
+        objData.strOdmSendNumber = If(blnTemporary, "", "E001" & Format(Val(Right(strNo1, 5)), "00000000"))
+        Return objData
+    End Function
+
     ''' <summary>Selects one row of a grid, as a click on it does.</summary>
     Protected Shared Sub SelectRow(ByVal objGrid As DataGridView, ByVal intRow As Integer)
         objGrid.ClearSelection()
