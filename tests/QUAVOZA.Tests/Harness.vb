@@ -33,6 +33,9 @@ Public MustInherit Class ProgramTest
         ' Mono's settings provider reads the test host's own exe config, not this assembly's, so
         ' the value stubs/app.config gives the program is set here.
         QUAVOZA.My.MySettings.Default("DbProviderFactory") = "QUAVOZA.Jet"
+        ' The program reads its provider before any SOAP call, as the top screen does at start;
+        ' Mono's web services client swaps the configuration system for its own on first use.
+        Data.Common.DbProviderFactories.GetFactory("QUAVOZA.Jet")
         common.gstrSoapUser = "tester"
         common.gstrSoapPass = "secret"
         mobjTimer.Start()
