@@ -354,7 +354,7 @@ Partial Class frmEdit
         '
         Me.mtxtDiagnosisDate.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.mtxtDiagnosisDate.Location = New System.Drawing.Point(171, 11)
-        Me.mtxtDiagnosisDate.Mask = "平成90年90月90日"
+        Me.mtxtDiagnosisDate.Mask = "令和90年90月90日"
         Me.mtxtDiagnosisDate.Name = "mtxtDiagnosisDate"
         Me.mtxtDiagnosisDate.Size = New System.Drawing.Size(100, 19)
         Me.mtxtDiagnosisDate.TabIndex = 1
@@ -383,7 +383,7 @@ Partial Class frmEdit
         '
         Me.mtxtPrintDate.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.mtxtPrintDate.Location = New System.Drawing.Point(171, 5)
-        Me.mtxtPrintDate.Mask = "平成90年90月90日"
+        Me.mtxtPrintDate.Mask = "令和90年90月90日"
         Me.mtxtPrintDate.Name = "mtxtPrintDate"
         Me.mtxtPrintDate.Size = New System.Drawing.Size(100, 19)
         Me.mtxtPrintDate.TabIndex = 1

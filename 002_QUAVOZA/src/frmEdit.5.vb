@@ -271,7 +271,7 @@ Partial Public Class frmEdit
         Dim wkstrShaping As String
         ' The era is fixed here, unlike the other dates, which take it from the selected option's
         ' caption.
-        wkstrText = "平成"
+        wkstrText = "令和"
         wkstrShaping = makeCheckDate(mtxtDeadDate)
         '日付の妥当性を確認
         mblnDeadDateFlg = checkDate(wkstrText & wkstrShaping, mtxtDeadDate, dt)

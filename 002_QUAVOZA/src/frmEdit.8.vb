@@ -246,7 +246,7 @@ Partial Public Class frmEdit
             Else
                 strDeadDate = strDeadDate & Format(mdtmDeadTime, "HH:mm:ss")
             End If
-            strDeadTimeType = "S001"
+            strDeadTimeType = "S002"
             '---
 
             '死後の経過

@@ -834,7 +834,7 @@ Partial Class frmEdit
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(29, 12)
         Me.Label5.TabIndex = 8
-        Me.Label5.Text = "平成"
+        Me.Label5.Text = "令和"
         '
         'mtxtDeadDate
         '

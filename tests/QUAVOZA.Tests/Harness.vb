@@ -22,6 +22,12 @@ Public MustInherit Class ProgramTest
     ''' <summary>Answers for the next message boxes and dialogs, in order; when empty, Yes.</summary>
     Protected ReadOnly Answers As New Queue(Of DialogResult)
     Private WithEvents mobjTimer As New Timer With {.Interval = 50}
+    ''' <summary>What the user does on a form once it shows, by the form's type, in order.</summary>
+    Private ReadOnly mobjScripts As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly mobjScripted As New HashSet(Of Form)
+    Private ReadOnly mobjScriptErrors As New List(Of Exception)
+    ''' <summary>Past this, every open form is closed, so that no wait loop of the program hangs a test.</summary>
+    Private ReadOnly mdtmDeadline As Date = Date.Now.AddSeconds(90)
     Private mobjServer As RegistryServer.RegistryServer
 
     Protected Sub New()
@@ -38,6 +44,8 @@ Public MustInherit Class ProgramTest
         Data.Common.DbProviderFactories.GetFactory("QUAVOZA.Jet")
         common.gstrSoapUser = "tester"
         common.gstrSoapPass = "secret"
+        ' The program is written for Japanese Windows: it reads era dates in the ja-JP culture.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ja-JP")
         mobjTimer.Start()
     End Sub
 
@@ -100,9 +108,40 @@ Public MustInherit Class ProgramTest
         Return objRows
     End Function
 
+    ''' <summary>Runs the action on the next form of type T that shows (modal or not), as the user would.</summary>
+    Protected Sub OnForm(Of T As Form)(ByVal objAction As Action(Of T))
+        mobjScripts.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(objForm) objAction(CType(objForm, T))))
+    End Sub
+
+    ''' <summary>Every scripted form showed and its script ran without error.</summary>
+    Protected Sub AssertScriptsRan()
+        If mobjScriptErrors.Count > 0 Then Throw New AggregateException(mobjScriptErrors)
+        Assert.Empty(mobjScripts.Select(Function(objScript) objScript.Key.Name))
+    End Sub
+
     Private Sub mobjTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mobjTimer.Tick
         For Each objForm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If objForm.Modal AndAlso objForm.Visible Then
+            If Date.Now > mdtmDeadline Then
+                objForm.Close()
+                Continue For
+            End If
+            If Not objForm.Visible OrElse mobjScripted.Contains(objForm) Then Continue For
+            Dim intScript As Integer = mobjScripts.FindIndex(Function(objScript) objScript.Key Is objForm.GetType())
+            If intScript >= 0 Then
+                Dim objScript As Action(Of Form) = mobjScripts(intScript).Value
+                mobjScripts.RemoveAt(intScript)
+                mobjScripted.Add(objForm)
+                ' Run from the message loop, not inside this tick, so that the timer still answers
+                ' the message boxes and dialogs the script brings up.
+                objForm.BeginInvoke(New MethodInvoker(Sub()
+                                                          Try
+                                                              objScript(objForm)
+                                                          Catch ex As Exception
+                                                              mobjScriptErrors.Add(ex)
+                                                              objForm.Close()
+                                                          End Try
+                                                      End Sub))
+            ElseIf objForm.Modal Then
                 Dim objField As FieldInfo = objForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Messages.Add(If(objField Is Nothing, objForm.Text, CStr(objField.GetValue(objForm))))
                 objForm.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
