@@ -40,8 +40,8 @@ Public Class clsOdm
     ''' the login user is left as the literal @@@0@@@ for the sender to fill in.
     ''' </summary>
     Public Function createOdmXmlString(ByVal strValues() As String) As String
-        Dim objText As New StringWriter
-        Using objWriter As XmlWriter = XmlWriter.Create(objText, New XmlWriterSettings With {.Indent = True})
+        Dim objText As New MemoryStream
+        Using objWriter As XmlWriter = XmlWriter.Create(objText, New XmlWriterSettings With {.Indent = True, .Encoding = New UTF8Encoding(False)})
             objWriter.WriteStartElement("ODM", cOdmNamespace)
             objWriter.WriteAttributeString("FileType", "Transactional")
             objWriter.WriteAttributeString("FileOID", "QUAVOZA." & getValue(strValues, cSendNumberIndex))
@@ -73,7 +73,7 @@ Public Class clsOdm
             Next
             objWriter.WriteEndDocument()
         End Using
-        Return objText.ToString()
+        Return Encoding.UTF8.GetString(objText.ToArray())
     End Function
 
     Private Function getValue(ByVal strValues() As String, ByVal intIndex As Integer) As String

@@ -89,4 +89,123 @@ Public Class CaseScreenTests
         ' Slot 19: the death time is known.
         Assert.Equal("S002", objXml.GetElementsByTagName("ItemData")(18).Attributes("Value").Value)
     End Sub
+
+    <Fact>
+    Public Sub ListedCaseOpensWithItsValuesAndStartsANewNumber()
+        Dim objCases As New clsCorpseDiagnosis
+        objCases.saveCorpseDiagnosisData(NewCase("000007", "0001", False, "person_name", "佐藤　花子", "appraisal_type", "2", "person_sex", "2", "dead_cause1", "肺炎"))
+        Dim objTop As New frmTop
+        objTop.Show()
+        Dim strValues As String = "", strNumber As String = ""
+        OnForm(Of frmEdit)(Sub(objEdit)
+                               strValues = String.Join(",", objEdit.txtAppraisalNo1.Text, objEdit.txtPersonName.Text, objEdit.rdoAppraisalType02.Checked, objEdit.rdoPersonSex02.Checked, objEdit.txtDeadCause1.Text, objEdit.txtDoctorName.Text)
+                               objEdit.btnNewAppraisalNo1.PerformClick()
+                               strNumber = objEdit.txtAppraisalNo1.Text
+                               objEdit.btnBack.PerformClick()
+                           End Sub)
+        OpenListed(objTop, 0)
+        AssertScriptsRan()
+        Assert.Equal("000007,佐藤　花子,True,True,肺炎,　", strValues)
+        Assert.Equal("000008", strNumber)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteKeepsTheCaseOnNoAndRemovesItOnYes()
+        Dim objCases As New clsCorpseDiagnosis
+        objCases.saveCorpseDiagnosisData(NewCase("000001", "0001", False))
+        Dim objTop As New frmTop
+        objTop.Show()
+        Answers.Enqueue(DialogResult.No)
+        Answers.Enqueue(DialogResult.Yes)
+        OnForm(Of frmEdit)(Sub(objEdit)
+                               objEdit.btnDeleteData.PerformClick()
+                               Assert.True(objEdit.Visible)
+                               objEdit.btnDeleteData.PerformClick()
+                           End Sub)
+        OpenListed(objTop, 0)
+        AssertScriptsRan()
+        Assert.Equal({"データ削除", "データ削除"}, Messages)
+        Assert.Empty(Sql("SELECT seq AS v FROM corpse_diagnosis"))
+        Assert.Equal(0, objTop.grdSearchResult.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ListSearchesOrdersAndShowsPastRevisionsApart()
+        Dim objCases As New clsCorpseDiagnosis
+        objCases.saveCorpseDiagnosisData(NewCase("000001", "0001", False, "person_name", "山田"))
+        objCases.saveCorpseDiagnosisData(NewCase("000001", "0002", False, "person_name", "山田"))
+        objCases.saveCorpseDiagnosisData(NewCase("000002", "0001", False, "person_name", "佐藤"))
+        Dim objTop As New frmTop
+        objTop.Show()
+        Dim objRows = Function() objTop.grdSearchResult.Rows.Cast(Of DataGridViewRow).Select(Function(objRow) CStr(objRow.Cells(0).Value) & "/" & CStr(objRow.Cells(5).Value)).ToList()
+        Assert.Equal(3, objTop.grdSearchResult.Rows.Count)
+        Assert.Equal({"法医　一郎"}, objTop.cboDoctor.Items.Cast(Of String))
+        Assert.Equal("'" & Date.Today.ToString("ggy年", JapaneseCulture()) & "'M月d日", objTop.dtpTo.CustomFormat)
+
+        objTop.rdoDspSeq2.Checked = True
+        Assert.Equal("000001", CStr(objTop.grdSearchResult.Rows(0).Cells(0).Value))
+        objTop.txtSearchText.Text = "佐藤"
+        objTop.btnSearch.PerformClick()
+        Assert.Equal({"000002/佐藤"}, objRows())
+        objTop.btnSearchClear.PerformClick()
+        Assert.Equal(3, objTop.grdSearchResult.Rows.Count)
+        ' In ascending order the older revision of 000001 comes first, in its own colour.
+        Assert.Equal(Color.Silver, objTop.grdSearchResult.Rows(0).Cells(0).Style.BackColor)
+        Assert.Equal(Color.Empty, objTop.grdSearchResult.Rows(1).Cells(0).Style.BackColor)
+    End Sub
+
+    <Fact>
+    Public Sub DoctorDiseaseAndCodesArePickedIntoTheCase()
+        Dim objTop As New frmTop
+        objTop.Show()
+        OnForm(Of frmDoctor)(Sub(objDoctor)
+                                 SelectRow(objDoctor.grdList, 0)
+                                 objDoctor.btnSelect.PerformClick()
+                             End Sub)
+        OnForm(Of frmNmain300)(Sub(objSearch)
+                                   objSearch.txtHyoki.Text = "溺死"
+                                   objSearch.btnSearch.PerformClick()
+                                   SelectRow(objSearch.grdList, 0)
+                                   objSearch.btnSelect.PerformClick()
+                               End Sub)
+        OnForm(Of frmIcdCommon)(Sub(objCodes)
+                                    objCodes.txtIcdSupplementaryCode.Text = "W65"
+                                    objCodes.btnSearch.PerformClick()
+                                    SelectRow(objCodes.grdList, 0)
+                                    objCodes.cboIcdPlaceCode.SelectedIndex = 1
+                                    objCodes.cboIcdActivityCode.SelectedIndex = 5
+                                    objCodes.btnSelect.PerformClick()
+                                End Sub)
+        Dim strPicked As String = ""
+        OnForm(Of frmEdit)(Sub(objEdit)
+                               objEdit.btnDoctor.PerformClick()
+                               objEdit.btnIcdCode1.PerformClick()
+                               objEdit.btnIcdCommon.PerformClick()
+                               strPicked = String.Join(",", objEdit.txtDoctorName.Text, objEdit.txtDoctorName.Tag, objEdit.txtIcdCode1.Text, objEdit.lblIcdCode1.Text,
+                                                       objEdit.txtIcdSupplementaryCode.Text, objEdit.txtIcdPlaceCode.Text, objEdit.txtIcdActivityCode.Text)
+                               objEdit.btnBack.PerformClick()
+                           End Sub)
+        objTop.btnNewEntry.PerformClick()
+        AssertScriptsRan()
+        Assert.Equal("法医　一郎,001,T751,溺死,W65,.0,4", strPicked)
+    End Sub
+
+    <Fact>
+    Public Sub SaveAndSendStoresTheCaseAtTheRegistry()
+        Dim strInbox As String = StartRegistry()
+        Dim objTop As New frmTop
+        objTop.Show()
+        OnForm(Of frmEdit)(Sub(objEdit)
+                               FillCase(objEdit, "山田　太郎")
+                               objEdit.txtDeadCause1.Text = "O'Brien症候群"
+                               objEdit.btnSaveAndSend.PerformClick()
+                           End Sub)
+        objTop.btnNewEntry.PerformClick()
+        AssertScriptsRan()
+        Assert.Equal({"保存処理後、すぐにデータの送信処理を行います。よろしいですか？", "送信が完了しました。"}, Messages)
+        Assert.Equal({"1,E00100000001"}, Sql("SELECT send_flg || ',' || odm_send_number AS v FROM corpse_diagnosis"))
+        Dim strSent As String = File.ReadAllText(Path.Combine(strInbox, "000001_0001.xml"))
+        Assert.Equal(Sql("SELECT odm_data AS v FROM corpse_diagnosis")(0).Replace(common.cOdmReplaceString_LoginName, "tester"), strSent)
+        Assert.Contains("O'Brien", strSent)
+    End Sub
 End Class
