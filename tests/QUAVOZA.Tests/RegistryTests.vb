@@ -87,4 +87,53 @@ Public Class RegistryTests
         Assert.Equal("E00100000001", objXml.SelectSingleNode("//o:SubjectData/@SubjectKey", objManager).Value)
         Assert.Contains(common.cOdmReplaceString_LoginName, strOdm)
     End Sub
+
+    Private Function SendScreen(ByVal intTicked As Integer) As List(Of String)
+        Dim objCases As New clsCorpseDiagnosis
+        Dim objOdm As New clsOdm
+        For Each strNo1 As String In {"000001", "000002", "000003"}
+            Dim objCase As clsCorpseDiagnosis.DbData = NewCase(strNo1, "0001", False)
+            Dim strValues(100) As String
+            strValues(11) = objCase.strOdmSendNumber
+            objCase.strOdmData = objOdm.createOdmXmlString(strValues)
+            objCases.saveCorpseDiagnosisData(objCase)
+        Next
+        objCases.updateSendFlg("000003", "0001", "E00100000003")
+        Dim objTop As New frmTop
+        objTop.Show()
+        Dim objListed As New List(Of String)
+        OnForm(Of frmSendOdmData)(Sub(objSend)
+                                      objListed.AddRange(objSend.grdList.Rows.Cast(Of DataGridViewRow).Select(Function(objRow) CStr(objRow.Cells(1).Value)))
+                                      objSend.btnAllSelect.PerformClick()
+                                      objSend.btnAllClear.PerformClick()
+                                      objSend.btnSendOdmData.PerformClick()
+                                      For i As Integer = 0 To intTicked - 1
+                                          objSend.grdList(0, i).Value = True
+                                      Next
+                                      objSend.btnSendOdmData.PerformClick()
+                                      objSend.btnBack.PerformClick()
+                                  End Sub)
+        objTop.btnSendOdmData.PerformClick()
+        AssertScriptsRan()
+        Return objListed
+    End Function
+
+    <Fact>
+    Public Sub SendScreenSendsTheTickedUnsentCases()
+        Dim strInbox As String = StartRegistry()
+        Assert.Equal({"000002", "000001"}, SendScreen(2))
+        Assert.Equal({"送信対象のデータが選択されていません。", "選択したデータを送信します。よろしいですか？", "送信が完了しました。"}, Messages)
+        Assert.Equal({"000001_0001.xml", "000002_0001.xml"}, Directory.GetFiles(strInbox).Select(Function(strFile) Path.GetFileName(strFile)).OrderBy(Function(strFile) strFile))
+        Assert.Contains("UserOID=""tester""", File.ReadAllText(Path.Combine(strInbox, "000001_0001.xml")))
+        Assert.Equal({"1", "1", "1"}, Sql("SELECT send_flg AS v FROM corpse_diagnosis"))
+    End Sub
+
+    <Fact>
+    Public Sub SendScreenReportsARefusedSendAndFlagsNothing()
+        StartRegistry()
+        StopRegistry()
+        SendScreen(1)
+        Assert.StartsWith("ODMデータの送信に失敗しました。", Messages(2))
+        Assert.Equal({"0", "0", "1"}, Sql("SELECT send_flg AS v FROM corpse_diagnosis ORDER BY appraisal_no1"))
+    End Sub
 End Class
