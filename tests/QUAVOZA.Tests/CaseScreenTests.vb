@@ -10,24 +10,6 @@ Public Class CaseScreenTests
         objDoctor.insertData(New clsDoctor.DbData With {.strCode = "001", .strSurname = "法医", .strName = "一郎"})
     End Sub
 
-    ''' <summary>What a definite save asks for: a died-at-home natural death with a known time.</summary>
-    Private Shared Sub FillCase(ByVal objEdit As frmEdit, ByVal strName As String)
-        objEdit.rdoAppraisalType01.Checked = True
-        objEdit.txtPersonName.Text = strName
-        objEdit.rdoPersonSex01.Checked = True
-        objEdit.rdoPersonBirthDate05.Checked = True
-        objEdit.txtJudgeAgeDetail.Text = "60歳代"
-        objEdit.rdoDeadTime02.Checked = True
-        objEdit.mtxtDeadTime.Text = "0130"
-        objEdit.mtxtDeadDate.Text = New common().getWarekiDate(Date.Today.AddDays(-1))
-        objEdit.rdoDeadPlaceType06.Checked = True
-        objEdit.txtDeadCause1.Text = "急性心筋梗塞"
-        objEdit.txtDeadTerm1.Text = "短時間"
-        objEdit.rdoDeadCauseType01.Checked = True
-        objEdit.txtDoctorName.Text = "法医　一郎"
-        objEdit.txtDoctorName.Tag = "001"
-    End Sub
-
     Private Function OpenListed(ByVal objTop As frmTop, ByVal intRow As Integer) As Object
         Return Invoke(objTop, "grdSearchResult_CellDoubleClick", objTop.grdSearchResult, New DataGridViewCellEventArgs(0, intRow))
     End Function
