@@ -358,8 +358,7 @@ Public Class frmTop
 
                     '死因の種類
                     strDeadCauseType = ""
-                    ' These cases compare against the unpadded codes "1" to "12".
-                    Select Case objCurrentData.xmlInputData.strDeadCauseType
+                    Select Case CStr(Val(objCurrentData.xmlInputData.strDeadCauseType))
                         Case "1"
                             strDeadCauseType = " 1　病死および自然死"
                         Case "2"

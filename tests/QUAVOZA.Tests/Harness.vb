@@ -23,7 +23,7 @@ Public MustInherit Class ProgramTest
     Protected ReadOnly Answers As New Queue(Of DialogResult)
     Private WithEvents mobjTimer As New Timer With {.Interval = 50}
     ''' <summary>What the user does on a form once it shows, by the form's type, in order.</summary>
-    Private ReadOnly mobjScripts As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly mobjScripts As New List(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private ReadOnly mobjScripted As New HashSet(Of Form)
     Private ReadOnly mobjScriptErrors As New List(Of Exception)
     ''' <summary>Past this, every open form is closed, so that no wait loop of the program hangs a test.</summary>
@@ -110,13 +110,24 @@ Public MustInherit Class ProgramTest
 
     ''' <summary>Runs the action on the next form of type T that shows (modal or not), as the user would.</summary>
     Protected Sub OnForm(Of T As Form)(ByVal objAction As Action(Of T))
-        mobjScripts.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(objForm) objAction(CType(objForm, T))))
+        mobjScripts.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(objForm) TypeOf objForm Is T, Sub(objForm) objAction(CType(objForm, T))))
+    End Sub
+
+    ''' <summary>Answers the next save dialog with this file name and its Save button.</summary>
+    Protected Sub OnSaveDialog(ByVal strFileName As String)
+        mobjScripts.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
+            Function(objForm) objForm.GetType().Name = "DialogForm",
+            Sub(objForm)
+                Dim objControls As List(Of Control) = objForm.Controls.Cast(Of Control).ToList()
+                objControls.OfType(Of ComboBox).First(Function(objBox) objBox.Text.EndsWith(".xls")).Text = strFileName
+                objControls.OfType(Of Button).First(Function(objButton) objButton.Text = "Save").PerformClick()
+            End Sub))
     End Sub
 
     ''' <summary>Every scripted form showed and its script ran without error.</summary>
     Protected Sub AssertScriptsRan()
         If mobjScriptErrors.Count > 0 Then Throw New AggregateException(mobjScriptErrors)
-        Assert.Empty(mobjScripts.Select(Function(objScript) objScript.Key.Name))
+        Assert.Empty(mobjScripts)
     End Sub
 
     Private Sub mobjTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mobjTimer.Tick
@@ -126,7 +137,7 @@ Public MustInherit Class ProgramTest
                 Continue For
             End If
             If Not objForm.Visible OrElse mobjScripted.Contains(objForm) Then Continue For
-            Dim intScript As Integer = mobjScripts.FindIndex(Function(objScript) objScript.Key Is objForm.GetType())
+            Dim intScript As Integer = mobjScripts.FindIndex(Function(objScript) objScript.Key(objForm))
             If intScript >= 0 Then
                 Dim objScript As Action(Of Form) = mobjScripts(intScript).Value
                 mobjScripts.RemoveAt(intScript)

@@ -1,0 +1,43 @@
+Imports NPOI.HSSF.UserModel
+
+Public Class ExcelTests
+    Inherits ProgramTest
+
+    Private ReadOnly mstrSaved As String = Path.Combine(Path.GetTempPath(), "quavoza_" & Guid.NewGuid().ToString("N") & ".xls")
+
+    Private Function Saved() As HSSFWorkbook
+        Using objStream As New FileStream(mstrSaved, FileMode.Open, FileAccess.Read)
+            Return New HSSFWorkbook(objStream)
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub CaseSummaryExportWritesOneRowPerCase()
+        ' A temporary case lists, but is no case to export.
+        Dim objCases As New clsCorpseDiagnosis
+        objCases.saveCorpseDiagnosisData(NewCase("000004", "0000", True))
+        Dim objTop As New frmTop
+        objTop.Show()
+        objTop.btnWriteExcel.PerformClick()
+        Assert.Equal({"データが存在しません。"}, Messages)
+
+        objCases.saveCorpseDiagnosisData(NewCase("000001", "0001", False, "appraisal_type", "1", "person_sex", "1", "judge_dead_cause", "溺死", "icd_code1", "T751", "dead_cause_type", "4"))
+        objCases.saveCorpseDiagnosisData(NewCase("000002", "0001", False, "appraisal_type", "2", "person_sex", "2", "dead_cause_type", "01"))
+        objCases.saveCorpseDiagnosisData(NewCase("000003", "0001", False, "appraisal_type", "4", "dead_cause_type", "12"))
+        OnSaveDialog(mstrSaved)
+        objTop.btnWriteExcel.PerformClick()
+        AssertScriptsRan()
+        ' Under Mono the program's Marshal.ReleaseComObject calls then refuse the stand-in's objects,
+        ' which are no COM objects; the book is saved before that.
+        Assert.Equal({"データが存在しません。", "エクセルの作成保存をしました。"}, Messages.Take(2))
+
+        Dim objBook As HSSFWorkbook = Saved()
+        Dim objSheet = objBook.GetSheetAt(0)
+        Assert.Equal("鑑定区分", objSheet.GetRow(0).GetCell(0).StringCellValue)
+        Assert.Equal(3, objSheet.LastRowNum)
+        Dim objRows = Enumerable.Range(1, 3).Select(Function(i) String.Join(",", {0, 1, 2, 6, 7, 8, 10}.Select(Function(c) objSheet.GetRow(i).GetCell(c).ToString()))).ToList()
+        Assert.Equal({"検案,001,000003,,,,12　不詳の死", "行政,001,000002,女,,, 1　病死および自然死", "司法,001,000001,男,溺死,T751, 4　溺水"}, objRows)
+        Assert.True(objBook.IsSheetHidden(1) AndAlso objBook.IsSheetHidden(2) AndAlso objBook.IsSheetHidden(3))
+        Assert.False(objBook.IsSheetHidden(0))
+    End Sub
+End Class
