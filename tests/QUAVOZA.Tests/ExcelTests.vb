@@ -24,7 +24,7 @@ Public Class ExcelTests
         objCases.saveCorpseDiagnosisData(NewCase("000001", "0001", False, "appraisal_type", "1", "person_sex", "1", "judge_dead_cause", "溺死", "icd_code1", "T751", "dead_cause_type", "4"))
         objCases.saveCorpseDiagnosisData(NewCase("000002", "0001", False, "appraisal_type", "2", "person_sex", "2", "dead_cause_type", "01"))
         objCases.saveCorpseDiagnosisData(NewCase("000003", "0001", False, "appraisal_type", "4", "dead_cause_type", "12"))
-        OnSaveDialog(mstrSaved)
+        OnFileDialog(mstrSaved)
         objTop.btnWriteExcel.PerformClick()
         AssertScriptsRan()
         ' Under Mono the program's Marshal.ReleaseComObject calls then refuse the stand-in's objects,
@@ -39,5 +39,54 @@ Public Class ExcelTests
         Assert.Equal({"検案,001,000003,,,,12　不詳の死", "行政,001,000002,女,,, 1　病死および自然死", "司法,001,000001,男,溺死,T751, 4　溺水"}, objRows)
         Assert.True(objBook.IsSheetHidden(1) AndAlso objBook.IsSheetHidden(2) AndAlso objBook.IsSheetHidden(3))
         Assert.False(objBook.IsSheetHidden(0))
+    End Sub
+
+    ''' <summary>Cases as the entry screen leaves them: 000002 sent, 000003 temporary, all by 法医　一郎.</summary>
+    Private Sub SaveCases()
+        Dim objDoctor As New clsDoctor
+        objDoctor.insertData(New clsDoctor.DbData With {.strCode = "001", .strSurname = "法医", .strName = "一郎"})
+        Dim objCases As New clsCorpseDiagnosis
+        For Each strNo1 As String In {"000001", "000002", "000003"}
+            objCases.saveCorpseDiagnosisData(NewCase(strNo1, If(strNo1 = "000003", "0000", "0001"), strNo1 = "000003",
+                                                     "appraisal_type", "1", "person_name", "氏名" & strNo1, "person_sex", "1", "dead_cause1", "死因" & strNo1,
+                                                     "doctor_name1", "法医", "doctor_name2", "一郎"))
+        Next
+        objCases.updateSendFlg("000002", "0001", "E00100000002")
+    End Sub
+
+    Private Function Ticked(ByVal objForm As frmExcelInputData) As String
+        Return String.Join("", objForm.grdList.Rows.Cast(Of DataGridViewRow).Select(Function(objRow) If(CBool(objRow.Cells(0).Value), "1", "0")))
+    End Function
+
+    <Fact>
+    Public Sub SavedDataExportSelectsSearchesAndWritesTheTickedRows()
+        SaveCases()
+        Dim objTop As New frmTop
+        objTop.Show()
+        Dim strSteps As New List(Of String)
+        OnFileDialog(mstrSaved)
+        OnForm(Of frmExcelInputData)(Sub(objForm)
+                                         objForm.btnExcelInputData.PerformClick()
+                                         objForm.btnAllSelect.PerformClick()
+                                         strSteps.Add(Ticked(objForm))
+                                         objForm.btnAllClear.PerformClick()
+                                         strSteps.Add(Ticked(objForm))
+                                         objForm.btnSelectSendedData.PerformClick()
+                                         strSteps.Add(Ticked(objForm))
+                                         objForm.btnExcelInputData.PerformClick()
+                                         objForm.txtSearchText.Text = "氏名000001"
+                                         objForm.btnSearch.PerformClick()
+                                         strSteps.Add(String.Join(",", objForm.grdList.Rows.Cast(Of DataGridViewRow).Select(Function(objRow) CStr(objRow.Cells(1).Value))))
+                                         objForm.btnBack.PerformClick()
+                                     End Sub)
+        objTop.btnExcelInputData.PerformClick()
+        AssertScriptsRan()
+        Assert.Equal({"111", "000", "010", "000001"}, strSteps)
+        Assert.Equal({"出力対象のデータが選択されていません。", "Excel出力します。よろしいですか？", "エクセルの作成保存をしました。"}, Messages.Take(3))
+
+        Dim objSheet = Saved().GetSheetAt(0)
+        Assert.Equal(1, objSheet.LastRowNum)
+        Assert.Equal(130, objSheet.GetRow(1).LastCellNum)
+        Assert.Equal({"001", "000002", "氏名000002", "0"}, {0, 1, 5, 129}.Select(Function(c) objSheet.GetRow(1).GetCell(c).ToString()))
     End Sub
 End Class

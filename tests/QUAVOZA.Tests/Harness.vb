@@ -113,14 +113,14 @@ Public MustInherit Class ProgramTest
         mobjScripts.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(objForm) TypeOf objForm Is T, Sub(objForm) objAction(CType(objForm, T))))
     End Sub
 
-    ''' <summary>Answers the next save dialog with this file name and its Save button.</summary>
-    Protected Sub OnSaveDialog(ByVal strFileName As String)
+    ''' <summary>Answers the next file dialog with this file name and its Save or Open button.</summary>
+    Protected Sub OnFileDialog(ByVal strFileName As String)
         mobjScripts.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
             Function(objForm) objForm.GetType().Name = "DialogForm",
             Sub(objForm)
                 Dim objControls As List(Of Control) = objForm.Controls.Cast(Of Control).ToList()
-                objControls.OfType(Of ComboBox).First(Function(objBox) objBox.Text.EndsWith(".xls")).Text = strFileName
-                objControls.OfType(Of Button).First(Function(objButton) objButton.Text = "Save").PerformClick()
+                objControls.Where(Function(objBox) objBox.GetType() Is GetType(ComboBox) AndAlso Not objBox.Text.Contains("(*.")).First().Text = strFileName
+                objControls.OfType(Of Button).First(Function(objButton) objButton.Text = "Save" OrElse objButton.Text = "Open").PerformClick()
             End Sub))
     End Sub
 
