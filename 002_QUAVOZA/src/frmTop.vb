@@ -2093,7 +2093,7 @@ Public Class frmTop
 
         '死亡の種別-発見
         strDeadDiscoveryType = ""
-        If strData(18).Equals("1") Then
+        If strData(19).Equals("1") Then
             strDeadDiscoveryType = "S001"
         Else
             strDeadDiscoveryType = "S002"

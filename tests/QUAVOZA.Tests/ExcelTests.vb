@@ -89,4 +89,71 @@ Public Class ExcelTests
         Assert.Equal(130, objSheet.GetRow(1).LastCellNum)
         Assert.Equal({"001", "000002", "氏名000002", "0"}, {0, 1, 5, 129}.Select(Function(c) objSheet.GetRow(1).GetCell(c).ToString()))
     End Sub
+
+    ''' <summary>Exports the saved cases through the export screen and returns the sheet's rows.</summary>
+    Private Function ExportedRows() As List(Of String())
+        Dim objTop As New frmTop
+        objTop.Show()
+        OnFileDialog(mstrSaved)
+        OnForm(Of frmExcelInputData)(Sub(objForm)
+                                         objForm.btnAllSelect.PerformClick()
+                                         objForm.btnExcelInputData.PerformClick()
+                                         objForm.btnBack.PerformClick()
+                                     End Sub)
+        objTop.btnExcelInputData.PerformClick()
+        objTop.Close()
+        Dim objSheet = Saved().GetSheetAt(0)
+        Return Enumerable.Range(0, objSheet.LastRowNum + 1).Select(Function(i) Enumerable.Range(0, 130).Select(Function(c) If(objSheet.GetRow(i).GetCell(c) Is Nothing, "", objSheet.GetRow(i).GetCell(c).ToString())).ToArray()).ToList()
+    End Function
+
+    Private Function Import(ByVal objRows As IEnumerable(Of String())) As frmTop
+        Dim strCsv As String = Path.Combine(Path.GetTempPath(), "quavoza_" & Guid.NewGuid().ToString("N") & ".csv")
+        File.WriteAllLines(strCsv, objRows.Select(Function(objRow) String.Join(",", objRow.Select(Function(strValue) """" & strValue.Replace("""", """""") & """"))), Text.Encoding.GetEncoding("shift_jis"))
+        Dim objTop As New frmTop
+        objTop.Show()
+        Messages.Clear()
+        OnFileDialog(strCsv)
+        objTop.btnImportCsvData.PerformClick()
+        AssertScriptsRan()
+        Return objTop
+    End Function
+
+    <Fact>
+    Public Sub PastDataImportSavesConfirmedAndTemporaryCasesWithANewDoctor()
+        SaveCases()
+        Dim objRows As List(Of String()) = ExportedRows()
+        Dim objConfirmed As String() = objRows.First(Function(objRow) objRow(1) = "000001")
+        Dim objTemporary As String() = objRows.First(Function(objRow) objRow(1) = "000003")
+        objConfirmed(1) = "100001"
+        objTemporary(1) = "100002"
+        objTemporary(72) = "新規　医師"
+        objConfirmed(18) = "自宅の浴室"
+        objConfirmed(19) = "1"
+        Dim objTop As frmTop = Import({objRows(0), objConfirmed, objTemporary})
+        Assert.Equal({"過去データの取り込みを行いますか？", "過去データの取り込みが完了しました。"}, Messages)
+        Assert.Equal({"100001,0001,0,001,E00100000003", "100002,0000,1,002,"}, Sql("SELECT appraisal_no1 || ',' || seq || ',' || temporary_flg || ',' || doctor_code || ',' || odm_send_number AS v FROM corpse_diagnosis WHERE appraisal_no1 LIKE '1%' ORDER BY appraisal_no1"))
+        Assert.Equal({"新規"}, Sql("SELECT surname AS v FROM doctor WHERE code = '002'"))
+        Dim objCases As New clsCorpseDiagnosis
+        objCases.selectData("100001", "0001")
+        Assert.Equal("氏名000001", objCases.Items(0).xmlInputData.strPersonName)
+        Assert.True(objCases.Items(0).xmlInputData.blnDeadPlaceDiscovery)
+        Dim objOdm As New Xml.XmlDocument
+        objOdm.LoadXml(objCases.Items(0).strOdmData)
+        Dim objItems As Xml.XmlNodeList = objOdm.GetElementsByTagName("ItemData")
+        Assert.Equal({"E00100000003", "自宅の浴室", "S001"}, {objOdm.GetElementsByTagName("SubjectData")(0).Attributes("SubjectKey").Value, objItems(22).Attributes("Value").Value, objItems(23).Attributes("Value").Value})
+        Assert.Equal(5, objTop.grdSearchResult.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub PastDataImportRefusesRepeatedOrSavedNumbers()
+        SaveCases()
+        Dim objRows As List(Of String()) = ExportedRows()
+        Dim objCase As String() = objRows.First(Function(objRow) objRow(1) = "000001")
+        Import({objRows(0), objCase})
+        Assert.Equal("取り込みデータ内に既に登録済みの鑑定番号が存在します。000001", Messages(1))
+        objCase(1) = "100001"
+        Import({objRows(0), objCase, objCase})
+        Assert.Equal("取り込みデータ内に鑑定番号が重複するものが存在します。100001", Messages(1))
+        Assert.Equal({"3"}, Sql("SELECT count(*) AS v FROM corpse_diagnosis"))
+    End Sub
 End Class
