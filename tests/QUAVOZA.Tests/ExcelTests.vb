@@ -3,7 +3,7 @@ Imports NPOI.HSSF.UserModel
 Public Class ExcelTests
     Inherits ProgramTest
 
-    Private ReadOnly mstrSaved As String = Path.Combine(Path.GetTempPath(), "quavoza_" & Guid.NewGuid().ToString("N") & ".xls")
+    Private ReadOnly mstrSaved As String = TempPath(".xls")
 
     Private Function Saved() As HSSFWorkbook
         Using objStream As New FileStream(mstrSaved, FileMode.Open, FileAccess.Read)
@@ -107,7 +107,7 @@ Public Class ExcelTests
     End Function
 
     Private Function Import(ByVal objRows As IEnumerable(Of String())) As frmTop
-        Dim strCsv As String = Path.Combine(Path.GetTempPath(), "quavoza_" & Guid.NewGuid().ToString("N") & ".csv")
+        Dim strCsv As String = TempPath(".csv")
         File.WriteAllLines(strCsv, objRows.Select(Function(objRow) String.Join(",", objRow.Select(Function(strValue) """" & strValue.Replace("""", """""") & """"))), Text.Encoding.GetEncoding("shift_jis"))
         Dim objTop As New frmTop
         objTop.Show()

@@ -29,6 +29,7 @@ Public MustInherit Class ProgramTest
     ''' <summary>Past this, every open form is closed, so that no wait loop of the program hangs a test.</summary>
     Private ReadOnly mdtmDeadline As Date = Date.Now.AddSeconds(90)
     Private mobjServer As RegistryServer.RegistryServer
+    Private ReadOnly mobjTempPaths As New List(Of String)
 
     Protected Sub New()
         cleanFolder()
@@ -63,7 +64,17 @@ Public MustInherit Class ProgramTest
             objForm.Dispose()
         Next
         cleanFolder()
+        For Each strPath As String In mobjTempPaths
+            If File.Exists(strPath) Then File.Delete(strPath)
+            If Directory.Exists(strPath) Then Directory.Delete(strPath, True)
+        Next
     End Sub
+
+    ''' <summary>A file or folder name in the temp folder, removed when the test ends.</summary>
+    Protected Function TempPath(ByVal strExtension As String) As String
+        mobjTempPaths.Add(Path.Combine(Path.GetTempPath(), "quavoza_" & Guid.NewGuid().ToString("N") & strExtension))
+        Return mobjTempPaths.Last()
+    End Function
 
     ''' <summary>Starts the registry stand-in on a free port and points the config at it.</summary>
     Protected Function StartRegistry() As String
@@ -71,7 +82,7 @@ Public MustInherit Class ProgramTest
         objProbe.Start()
         Dim intPort As Integer = CType(objProbe.LocalEndpoint, Net.IPEndPoint).Port
         objProbe.Stop()
-        Dim strInbox As String = Path.Combine(Path.GetTempPath(), "registry" & intPort)
+        Dim strInbox As String = TempPath("")
         mobjServer = New RegistryServer.RegistryServer(intPort, "tester", "secret", strInbox)
         mobjServer.Start()
         SetConfig("soap/uri", "http://127.0.0.1:" & intPort)
