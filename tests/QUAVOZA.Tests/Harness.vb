@@ -225,11 +225,6 @@ Public MustInherit Class ProgramTest
         objGrid.Rows(intRow).Selected = True
     End Sub
 
-    ''' <summary>A private field of a form or class.</summary>
-    Protected Shared Function Member(ByVal objTarget As Object, ByVal strName As String) As Object
-        Return objTarget.GetType().GetField(strName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(objTarget)
-    End Function
-
     ''' <summary>Calls a private method, as the screen's own events do.</summary>
     Protected Shared Function Invoke(ByVal objTarget As Object, ByVal strName As String, ParamArray objArgs() As Object) As Object
         Return objTarget.GetType().GetMethod(strName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(objTarget, objArgs)
