@@ -725,20 +725,20 @@ Public Class frmExcelInputData
             End If
 
             '終了処理
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(objSheet)
+            If System.Runtime.InteropServices.Marshal.IsComObject(objSheet) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(objSheet)
             objSheet = Nothing
 
             ' Close does not save again. When the dialog was cancelled, the filled sheet is
             ' discarded and the template file is left as it was.
             objBook.Close(False)
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(objBook)
+            If System.Runtime.InteropServices.Marshal.IsComObject(objBook) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(objBook)
             objBook = Nothing
             objBooks.Close()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(objBooks)
+            If System.Runtime.InteropServices.Marshal.IsComObject(objBooks) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(objBooks)
             objBooks = Nothing
 
             objExcel.Quit()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
+            If System.Runtime.InteropServices.Marshal.IsComObject(objExcel) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
             objExcel = Nothing
         Catch ex As Exception
             MsgBox("エクセル作成に失敗しました。" & ex.Message)

@@ -510,18 +510,18 @@ Public Class frmTop
 
                 ' Each COM object is released in reverse order of creation. A reference left alive
                 ' keeps an invisible Excel process running after Quit.
-                Runtime.InteropServices.Marshal.ReleaseComObject(objSheet)       '重要、これ忘れると刺さる。
+                If Runtime.InteropServices.Marshal.IsComObject(objSheet) Then Runtime.InteropServices.Marshal.ReleaseComObject(objSheet)       '重要、これ忘れると刺さる。
                 objSheet = Nothing
                 ' Close(False) discards changes, because any save has already happened through
                 ' SaveAs.
                 objBook.Close(False)                             '重要、ブック閉じて
-                Runtime.InteropServices.Marshal.ReleaseComObject(objBook)        '重要、これも忘れると刺さる
+                If Runtime.InteropServices.Marshal.IsComObject(objBook) Then Runtime.InteropServices.Marshal.ReleaseComObject(objBook)        '重要、これも忘れると刺さる
                 objBook = Nothing
                 objBooks.Close()                                 '重要、ブックも閉じて
-                Runtime.InteropServices.Marshal.ReleaseComObject(objBooks)       '重要、これも忘れると刺さる
+                If Runtime.InteropServices.Marshal.IsComObject(objBooks) Then Runtime.InteropServices.Marshal.ReleaseComObject(objBooks)       '重要、これも忘れると刺さる
                 objBooks = Nothing
                 objExcel.Quit()                                  '重要、エクセルを閉じろ！
-                Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)       '重要、これも忘れると刺さる
+                If Runtime.InteropServices.Marshal.IsComObject(objExcel) Then Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)       '重要、これも忘れると刺さる
                 objExcel = Nothing
 
             Catch ex As Exception

@@ -26,10 +26,10 @@ Public Class ExcelTests
         objCases.saveCorpseDiagnosisData(NewCase("000003", "0001", False, "appraisal_type", "4", "dead_cause_type", "12"))
         OnFileDialog(mstrSaved)
         objTop.btnWriteExcel.PerformClick()
+        OnFileDialog(Nothing)
+        objTop.btnWriteExcel.PerformClick()
         AssertScriptsRan()
-        ' Under Mono the program's Marshal.ReleaseComObject calls then refuse the stand-in's objects,
-        ' which are no COM objects; the book is saved before that.
-        Assert.Equal({"データが存在しません。", "エクセルの作成保存をしました。"}, Messages.Take(2))
+        Assert.Equal({"データが存在しません。", "エクセルの作成保存をしました。"}, Messages)
 
         Dim objBook As HSSFWorkbook = Saved()
         Dim objSheet = objBook.GetSheetAt(0)
@@ -65,6 +65,7 @@ Public Class ExcelTests
         objTop.Show()
         Dim strSteps As New List(Of String)
         OnFileDialog(mstrSaved)
+        OnFileDialog(Nothing)
         OnForm(Of frmExcelInputData)(Sub(objForm)
                                          objForm.btnExcelInputData.PerformClick()
                                          objForm.btnAllSelect.PerformClick()
@@ -74,6 +75,7 @@ Public Class ExcelTests
                                          objForm.btnSelectSendedData.PerformClick()
                                          strSteps.Add(Ticked(objForm))
                                          objForm.btnExcelInputData.PerformClick()
+                                         objForm.btnExcelInputData.PerformClick()
                                          objForm.txtSearchText.Text = "氏名000001"
                                          objForm.btnSearch.PerformClick()
                                          strSteps.Add(String.Join(",", objForm.grdList.Rows.Cast(Of DataGridViewRow).Select(Function(objRow) CStr(objRow.Cells(1).Value))))
@@ -82,7 +84,7 @@ Public Class ExcelTests
         objTop.btnExcelInputData.PerformClick()
         AssertScriptsRan()
         Assert.Equal({"111", "000", "010", "000001"}, strSteps)
-        Assert.Equal({"出力対象のデータが選択されていません。", "Excel出力します。よろしいですか？", "エクセルの作成保存をしました。"}, Messages.Take(3))
+        Assert.Equal({"出力対象のデータが選択されていません。", "Excel出力します。よろしいですか？", "エクセルの作成保存をしました。", "Excel出力します。よろしいですか？"}, Messages)
 
         Dim objSheet = Saved().GetSheetAt(0)
         Assert.Equal(1, objSheet.LastRowNum)

@@ -124,14 +124,14 @@ Public MustInherit Class ProgramTest
         mobjScripts.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(objForm) TypeOf objForm Is T, Sub(objForm) objAction(CType(objForm, T))))
     End Sub
 
-    ''' <summary>Answers the next file dialog with this file name and its Save or Open button.</summary>
+    ''' <summary>Answers the next file dialog with this file name and its Save or Open button; Nothing cancels it.</summary>
     Protected Sub OnFileDialog(ByVal strFileName As String)
         mobjScripts.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
             Function(objForm) objForm.GetType().Name = "DialogForm",
             Sub(objForm)
                 Dim objControls As List(Of Control) = objForm.Controls.Cast(Of Control).ToList()
-                objControls.Where(Function(objBox) objBox.GetType() Is GetType(ComboBox) AndAlso Not objBox.Text.Contains("(*.")).First().Text = strFileName
-                objControls.OfType(Of Button).First(Function(objButton) objButton.Text = "Save" OrElse objButton.Text = "Open").PerformClick()
+                If strFileName IsNot Nothing Then objControls.Where(Function(objBox) objBox.GetType() Is GetType(ComboBox) AndAlso Not objBox.Text.Contains("(*.")).First().Text = strFileName
+                objControls.OfType(Of Button).First(Function(objButton) If(strFileName Is Nothing, objButton.Text = "Cancel", objButton.Text = "Save" OrElse objButton.Text = "Open")).PerformClick()
             End Sub))
     End Sub
 
