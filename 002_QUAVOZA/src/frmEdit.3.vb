@@ -470,13 +470,13 @@ Partial Public Class frmEdit
         'アクティブ時に範囲外の数値によるメッセージの発生をブロック
         If mtxtJudgeAgeYear.ReadOnly Then Exit Sub
         '年齢を保存
-        If mtxtJudgeAgeYear.Text.Length = 0 Then
+        If getMaskedText(mtxtJudgeAgeYear).Length = 0 Then
             ' -1 records "no age entered" before setEnableFetusInfo reads mintAge.
             mintAge = -1
         Else
             ' CInt raises an exception for text that is not a number, so the box must hold digits
             ' only whenever it is not ReadOnly.
-            mintAge = CInt(mtxtJudgeAgeYear.Text)
+            mintAge = CInt(getMaskedText(mtxtJudgeAgeYear))
         End If
         setEnableFetusInfo()
     End Sub

@@ -769,9 +769,9 @@ Partial Class frmEdit
         Me.mtxtJudgeAgeYear.BackColor = System.Drawing.Color.White
         Me.mtxtJudgeAgeYear.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.mtxtJudgeAgeYear.Location = New System.Drawing.Point(82, 8)
-        Me.mtxtJudgeAgeYear.ReadOnly = True
         Me.mtxtJudgeAgeYear.Mask = "999"
         Me.mtxtJudgeAgeYear.Name = "mtxtJudgeAgeYear"
+        Me.mtxtJudgeAgeYear.ReadOnly = True
         Me.mtxtJudgeAgeYear.Size = New System.Drawing.Size(33, 19)
         Me.mtxtJudgeAgeYear.TabIndex = 1
         Me.mtxtJudgeAgeYear.TextAlign = System.Windows.Forms.HorizontalAlignment.Right

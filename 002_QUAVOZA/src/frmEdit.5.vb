@@ -74,6 +74,23 @@ Partial Public Class frmEdit
     End Function
 #End Region
 
+#Region "入力文字列の取得"
+    ''' <summary>
+    ''' 入力文字列の取得
+    ''' </summary>
+    ''' <param name="objMaskedTextBox">対象のマスクテキストボックス</param>
+    ''' <returns>TextMaskFormatに従った入力文字列</returns>
+    ''' <remarks></remarks>
+    Private Function getMaskedText(ByVal objMaskedTextBox As MaskedTextBox) As String
+        ' This is the box's Text as TextMaskFormat gives it. Mono raises TextChanged while it writes
+        ' the display text, and Text then holds the prompt and literal characters; the provider
+        ' already holds what was typed.
+        With objMaskedTextBox
+            Return .MaskedTextProvider.ToString((.TextMaskFormat And MaskFormat.IncludePrompt) <> 0, (.TextMaskFormat And MaskFormat.IncludeLiterals) <> 0)
+        End With
+    End Function
+#End Region
+
 #Region "チェック用日時の作成"
     ''' <summary>
     ''' チェック用日時の作成
@@ -86,18 +103,18 @@ Partial Public Class frmEdit
         ' The mask text holds only the typed digits, two each for year, month and day. Parts not
         ' yet typed are filled with two spaces. For example, "3012" becomes "30年12月  日". An empty
         ' box matches no Case and returns "".
-        Select Case objMaskedTextbox.Text.Length
+        Select Case getMaskedText(objMaskedTextbox).Length
             Case 1, 2
-                strMakeCheckdate = objMaskedTextbox.Text & "年"
+                strMakeCheckdate = getMaskedText(objMaskedTextbox) & "年"
                 strMakeCheckdate = strMakeCheckdate & "  月  日"
             Case 3, 4
-                strMakeCheckdate = objMaskedTextbox.Text.Substring(0, 2) & "年"
-                strMakeCheckdate = strMakeCheckdate & objMaskedTextbox.Text.Substring(2, objMaskedTextbox.Text.Length - 2) & "月"
+                strMakeCheckdate = getMaskedText(objMaskedTextbox).Substring(0, 2) & "年"
+                strMakeCheckdate = strMakeCheckdate & getMaskedText(objMaskedTextbox).Substring(2, getMaskedText(objMaskedTextbox).Length - 2) & "月"
                 strMakeCheckdate = strMakeCheckdate & "  日"
             Case 5, 6
-                strMakeCheckdate = objMaskedTextbox.Text.Substring(0, 2) & "年"
-                strMakeCheckdate = strMakeCheckdate & objMaskedTextbox.Text.Substring(2, 2) & "月"
-                strMakeCheckdate = strMakeCheckdate & objMaskedTextbox.Text.Substring(4, objMaskedTextbox.Text.Length - 4) & "日"
+                strMakeCheckdate = getMaskedText(objMaskedTextbox).Substring(0, 2) & "年"
+                strMakeCheckdate = strMakeCheckdate & getMaskedText(objMaskedTextbox).Substring(2, 2) & "月"
+                strMakeCheckdate = strMakeCheckdate & getMaskedText(objMaskedTextbox).Substring(4, getMaskedText(objMaskedTextbox).Length - 4) & "日"
         End Select
         Return strMakeCheckdate
     End Function
@@ -148,7 +165,7 @@ Partial Public Class frmEdit
     ''' <remarks></remarks>
     Private Function getInputDateText(ByVal text As String, ByVal objMaskedTextBox As MaskedTextBox) As String
         'テキストボックスが空なら即return
-        If objMaskedTextBox.Text.Length = 0 Then
+        If getMaskedText(objMaskedTextBox).Length = 0 Then
             Return ""
         End If
         Dim dt As Date          '変換後日付格納用
@@ -160,7 +177,7 @@ Partial Public Class frmEdit
             Return ""
         End Try
         '入力された長さにより表示年月日を設定する
-        Select Case objMaskedTextBox.Text.Length
+        Select Case getMaskedText(objMaskedTextBox).Length
             ' The result keeps only as much as was typed: yyyy, yyyyMM or yyyyMMdd.
             Case 1, 2
                 getInputDateText = Format(dt, "yyyy")
@@ -189,11 +206,11 @@ Partial Public Class frmEdit
             ' flag goes False and the text turns red unless nothing was typed.
             If objMaskedTextBox.MaskCompleted = False Then Throw New ApplicationException("入力規則に合っていません。")
             '１１５９以降の時間は正しい時間ではない
-            If objMaskedTextBox.Text.CompareTo("1159") > 0 Then Throw New ApplicationException("時刻が正しくありません。")
+            If getMaskedText(objMaskedTextBox).CompareTo("1159") > 0 Then Throw New ApplicationException("時刻が正しくありません。")
             ' The prefix is the AM or PM word, so "午後" with "0930" becomes "午後09時30分" before the
             ' implicit conversion to Date. A string that will not convert lands in the Catch and
             ' returns False.
-            dt = text & objMaskedTextBox.Text.Substring(0, 2) & "時" & objMaskedTextBox.Text.Substring(2, 2) & "分"
+            dt = text & getMaskedText(objMaskedTextBox).Substring(0, 2) & "時" & getMaskedText(objMaskedTextBox).Substring(2, 2) & "分"
             objMaskedTextBox.ForeColor = Color.Black
             Return True
         Catch ex As Exception
@@ -343,7 +360,7 @@ Partial Public Class frmEdit
         End Select
         ' The raw mask text is used with no shaping, and the parsed date goes straight into
         ' mdtmInjuryDate.
-        mblnInjuryDateFlg = checkDate(wkstrText & mtxtInjuryDate.Text, mtxtInjuryDate, mdtmInjuryDate)
+        mblnInjuryDateFlg = checkDate(wkstrText & getMaskedText(mtxtInjuryDate), mtxtInjuryDate, mdtmInjuryDate)
     End Sub
 #End Region
 
@@ -398,7 +415,7 @@ Partial Public Class frmEdit
     ''' <remarks></remarks>
     Private Sub checkDiagnosisDate()
         ' There is no era prefix, so the mask text alone must convert to a date.
-        mblnDiagnosisDateFlg = checkDate(mtxtDiagnosisDate.Text, mtxtDiagnosisDate, mdtmDiagnosisDate)
+        mblnDiagnosisDateFlg = checkDate(getMaskedText(mtxtDiagnosisDate), mtxtDiagnosisDate, mdtmDiagnosisDate)
     End Sub
 #End Region
 
@@ -408,7 +425,7 @@ Partial Public Class frmEdit
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub checkPrintDate()
-        mblnPrintDateFlg = checkDate(mtxtPrintDate.Text, mtxtPrintDate, mdtmPrintDate)
+        mblnPrintDateFlg = checkDate(getMaskedText(mtxtPrintDate), mtxtPrintDate, mdtmPrintDate)
     End Sub
 #End Region
 

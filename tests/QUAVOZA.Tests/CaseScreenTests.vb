@@ -73,6 +73,39 @@ Public Class CaseScreenTests
     End Sub
 
     <Fact>
+    Public Sub TypedBirthAndDeathDatesGiveTheAgeAndAreSaved()
+        Dim objTop As New frmTop
+        objTop.Show()
+        Dim strTyped As String = "", strOpened As String = ""
+        OnForm(Of frmEdit)(Sub(objEdit)
+                               FillCase(objEdit, "山田　太郎")
+                               objEdit.rdoPersonBirthDate02.Checked = True
+                               objEdit.mtxtPersonBirthDate.Text = "300230"
+                               strTyped = objEdit.mtxtPersonBirthDate.ForeColor.Name
+                               objEdit.mtxtPersonBirthDate.Text = "300405"
+                               objEdit.mtxtDeadDate.Text = "071214"
+                               objEdit.mtxtDeadTime.Text = "0130"
+                               strTyped = String.Join(",", strTyped, objEdit.mtxtPersonBirthDate.ForeColor.Name, objEdit.mtxtDeadDate.ForeColor.Name,
+                                                      objEdit.mtxtDeadTime.ForeColor.Name, objEdit.mtxtJudgeAgeYear.Text, objEdit.mtxtJudgeAgeYear.ReadOnly)
+                               objEdit.btnSaveTemporary.PerformClick()
+                           End Sub)
+        objTop.btnNewEntry.PerformClick()
+        Dim objSaved = Function() Sql("SELECT temporary_flg || ',' || input_data AS v FROM corpse_diagnosis")(0)
+        Assert.Matches("^1,.*<person_birth_date>19550405</person_birth_date>.*<judge_age_year>70</judge_age_year>", objSaved())
+
+        OnForm(Of frmEdit)(Sub(objEdit)
+                               strOpened = objEdit.mtxtPersonBirthDate.Text & "," & objEdit.mtxtJudgeAgeYear.Text
+                               objEdit.btnSaveDecision.PerformClick()
+                           End Sub)
+        OpenListed(objTop, 0)
+        AssertScriptsRan()
+        Assert.Equal("Red,Black,Black,Black,70,True", strTyped)
+        Assert.Equal("300405,70", strOpened)
+        Assert.Equal({"一時保存されました。", "新たなデータで確定保存されました。"}, Messages)
+        Assert.Matches("^0,.*<person_birth_date>19550405</person_birth_date>.*<judge_age_year>70</judge_age_year>", objSaved())
+    End Sub
+
+    <Fact>
     Public Sub ListedCaseOpensWithItsValuesAndStartsANewNumber()
         Dim objCases As New clsCorpseDiagnosis
         objCases.saveCorpseDiagnosisData(NewCase("000007", "0001", False, "person_name", "佐藤　花子", "appraisal_type", "2", "person_sex", "2", "dead_cause1", "肺炎"))
