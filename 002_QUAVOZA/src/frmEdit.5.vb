@@ -100,21 +100,22 @@ Partial Public Class frmEdit
     ''' <remarks></remarks>
     Private Function makeCheckDate(ByVal objMaskedTextbox As MaskedTextBox) As String
         Dim strMakeCheckdate As String = ""
+        Dim strText As String = getMaskedText(objMaskedTextbox)
         ' The mask text holds only the typed digits, two each for year, month and day. Parts not
         ' yet typed are filled with two spaces. For example, "3012" becomes "30年12月  日". An empty
         ' box matches no Case and returns "".
-        Select Case getMaskedText(objMaskedTextbox).Length
+        Select Case strText.Length
             Case 1, 2
-                strMakeCheckdate = getMaskedText(objMaskedTextbox) & "年"
+                strMakeCheckdate = strText & "年"
                 strMakeCheckdate = strMakeCheckdate & "  月  日"
             Case 3, 4
-                strMakeCheckdate = getMaskedText(objMaskedTextbox).Substring(0, 2) & "年"
-                strMakeCheckdate = strMakeCheckdate & getMaskedText(objMaskedTextbox).Substring(2, getMaskedText(objMaskedTextbox).Length - 2) & "月"
+                strMakeCheckdate = strText.Substring(0, 2) & "年"
+                strMakeCheckdate = strMakeCheckdate & strText.Substring(2, strText.Length - 2) & "月"
                 strMakeCheckdate = strMakeCheckdate & "  日"
             Case 5, 6
-                strMakeCheckdate = getMaskedText(objMaskedTextbox).Substring(0, 2) & "年"
-                strMakeCheckdate = strMakeCheckdate & getMaskedText(objMaskedTextbox).Substring(2, 2) & "月"
-                strMakeCheckdate = strMakeCheckdate & getMaskedText(objMaskedTextbox).Substring(4, getMaskedText(objMaskedTextbox).Length - 4) & "日"
+                strMakeCheckdate = strText.Substring(0, 2) & "年"
+                strMakeCheckdate = strMakeCheckdate & strText.Substring(2, 2) & "月"
+                strMakeCheckdate = strMakeCheckdate & strText.Substring(4, strText.Length - 4) & "日"
         End Select
         Return strMakeCheckdate
     End Function
