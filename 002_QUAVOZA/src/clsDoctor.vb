@@ -72,6 +72,7 @@ Public Class clsDoctor
 
             ' SQL（検索）の実行。
             If mobjDbConnection.executeSQL(strSelect) = True Then
+                selectData = True
                 Do While mobjDbConnection.dbNext = True
                     mlngDataCount += 1
                     ' The array grows by one per row, and the first row overwrites the empty
@@ -90,8 +91,7 @@ Public Class clsDoctor
             ' データベースクローズ
             If mobjDbConnection.dbClose = False Then
                 MsgBox(mobjDbConnection.ErrMsg, MsgBoxStyle.Critical)
-            Else
-                selectData = True
+                selectData = False
             End If
         End If
     End Function
@@ -118,6 +118,7 @@ Public Class clsDoctor
 
             ' SQL（検索）の実行。
             If mobjDbConnection.executeSQL(strSelect) = True Then
+                selectData = True
                 Do While mobjDbConnection.dbNext = True
                     mlngDataCount += 1
                     ReDim Preserve mDbData(mlngDataCount - 1)
@@ -134,8 +135,7 @@ Public Class clsDoctor
             ' データベースクローズ
             If mobjDbConnection.dbClose = False Then
                 MsgBox(mobjDbConnection.ErrMsg, MsgBoxStyle.Critical)
-            Else
-                selectData = True
+                selectData = False
             End If
         End If
     End Function
@@ -211,6 +211,7 @@ Public Class clsDoctor
             ' SQL（更新）の実行。
             If mobjDbConnection.updateSQL(strInsert) = False Then
                 MsgBox(mobjDbConnection.ErrMsg, MsgBoxStyle.Critical)
+                mobjDbConnection.dbClose()
             Else
                 ' データベースクローズ
                 If mobjDbConnection.dbClose = False Then
@@ -243,6 +244,7 @@ Public Class clsDoctor
             ' SQL（更新）の実行。
             If mobjDbConnection.updateSQL(strSQL) = False Then
                 MsgBox(mobjDbConnection.ErrMsg, MsgBoxStyle.Critical)
+                mobjDbConnection.dbClose()
             Else
                 ' データベースクローズ
                 If mobjDbConnection.dbClose = False Then
@@ -268,6 +270,7 @@ Public Class clsDoctor
             ' SQL（削除）の実行。
             If mobjDbConnection.updateSQL(strDelete) = False Then
                 MsgBox(mobjDbConnection.ErrMsg, MsgBoxStyle.Critical)
+                mobjDbConnection.dbClose()
             Else
                 ' データベースクローズ
                 If mobjDbConnection.dbClose = False Then
