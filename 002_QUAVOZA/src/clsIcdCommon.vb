@@ -100,6 +100,8 @@ Public Class clsIcdCommon
                 Loop
             Else
                 MsgBox(mobjDbConnection.ErrMsg, MsgBoxStyle.Critical)
+                mobjDbConnection.dbClose()
+                Exit Function
             End If
 
             ' f[^x[XN[Y
@@ -143,6 +145,8 @@ Public Class clsIcdCommon
                 Loop
             Else
                 MsgBox(mobjDbConnection.ErrMsg, MsgBoxStyle.Critical)
+                mobjDbConnection.dbClose()
+                Exit Function
             End If
 
             ' f[^x[XN[Y
