@@ -182,7 +182,7 @@ Public Class clsNmain300
     End Function
 
     ''' <summary>
-    ''' Exact-match lookup on the management number. The query carries no ORDER BY.
+    ''' Exact-match lookup on the management number and the ICD-10 code. The query carries no ORDER BY.
     ''' </summary>
     Public Function selectData(ByVal strKanrino As String, ByVal strIcd10 As String) As Boolean
         ' データベースの検索条件に一致した内容を全て配列に格納する。
@@ -201,6 +201,7 @@ Public Class clsNmain300
             strSelect = "SELECT * FROM nmain300"
             strSelect = strSelect & " WHERE kanrino = '" & escapeSql(strKanrino) & "'"
             strWhere = strWhere & " AND icd10 = '" & escapeSql(strIcd10) & "'"
+            strSelect = strSelect & strWhere
 
             ' SQL（検索）の実行。
             If mobjDbConnection.executeSQL(strSelect) = True Then
