@@ -219,7 +219,7 @@ Public Class common
         Select Case strDate.Length
             Case 4
                 dtmDate = CDate(Format(CInt(strDate & "0101"), "0000/00/00"))
-                getWarekiFullDateForPrint = dtmDate.ToString("y", myCulture)
+                getWarekiFullDateForPrint = dtmDate.ToString("%y", myCulture)
             Case 6
                 dtmDate = CDate(Format(CInt(strDate & "01"), "0000/00/00"))
                 ' The "." is written as a literal, so changing cSplitCharDateForPrint does not
