@@ -96,6 +96,8 @@ Public Class frmDoctor
             If objDoctor.deleteData(mobjDbData(mintSelectIndex).strCode) = False Then
                 Exit Sub
             End If
+            ' Edit mode is left, so that no later update writes to the row that takes this index.
+            If mblnUpdFlg Then Call btnEdit_Click(sender, e)
             ' The list is re-read after a delete so that the grid and mobjDbData match again.
             Call dispGird()
         Else
@@ -225,6 +227,10 @@ Public Class frmDoctor
             btnSelect.Enabled = True
             btnEdit.Enabled = True
             btnDelete.Enabled = True
+        Else
+            btnSelect.Enabled = False
+            btnEdit.Enabled = False
+            btnDelete.Enabled = False
         End If
 
         Call setDataGridView()
