@@ -463,6 +463,7 @@ Partial Public Class frmEdit
             txtDoctorName.Text = objfrmDoctor.Surname & "　" & objfrmDoctor._Name
             txtDoctorName.Tag = objfrmDoctor.Code
         End If
+        objfrmDoctor.Dispose()
         Me.TopMost = True
     End Sub
 
@@ -522,6 +523,7 @@ Partial Public Class frmEdit
             ' The tooltip repeats the label text, so the full name can be read on hover.
             Me.ToolTip1.SetToolTip(Me.lblIcdCode1, Me.lblIcdCode1.Text)
         End If
+        objfrm.Dispose()
         Me.TopMost = True
     End Sub
 
@@ -536,6 +538,7 @@ Partial Public Class frmEdit
             lblIcdCode2.Text = objfrm.Hyoki
             Me.ToolTip1.SetToolTip(Me.lblIcdCode2, Me.lblIcdCode2.Text)
         End If
+        objfrm.Dispose()
         Me.TopMost = True
     End Sub
 
@@ -550,6 +553,7 @@ Partial Public Class frmEdit
             lblIcdCode3.Text = objfrm.Hyoki
             Me.ToolTip1.SetToolTip(Me.lblIcdCode3, Me.lblIcdCode3.Text)
         End If
+        objfrm.Dispose()
         Me.TopMost = True
     End Sub
 
@@ -574,6 +578,7 @@ Partial Public Class frmEdit
                 .SetToolTip(Me.lblIcdActivityCode, Me.lblIcdActivityCode.Text)
             End With
         End If
+        objfrm.Dispose()
         Me.TopMost = True
     End Sub
 
