@@ -447,7 +447,7 @@ Partial Public Class frmEdit
         Else
             ' Falls back to the judged age year stored with the record. CInt throws if that text
             ' is not numeric.
-            If Trim(xmlData.strJudgeAgeYear.Length) > 0 Then
+            If Trim(xmlData.strJudgeAgeYear).Length > 0 Then
                 mintAge = CInt(xmlData.strJudgeAgeYear)
             End If
         End If
