@@ -58,6 +58,9 @@ Partial Public Class frmEdit
             Dim strSeq As String
             ' データの入力チェック処理
             If Not checkInputData(blnUpdateFlg) Then
+                Me.Cursor = Cursors.Default
+                mobjProcessDialogForPrint.Close()
+                mblnProcessDialogFlg = False
                 Exit Sub
             End If
 
@@ -72,6 +75,9 @@ Partial Public Class frmEdit
             End If
 
             If Not saveInputData(strSeq, blnUpdateFlg) Then
+                Me.Cursor = Cursors.Default
+                mobjProcessDialogForPrint.Close()
+                mblnProcessDialogFlg = False
                 Exit Sub
             End If
 
@@ -113,6 +119,7 @@ Partial Public Class frmEdit
 
         ' 印刷実行後処理（登録処理・印刷フラグ更新）
         If Not (objCSCDiag.updatePrintFlg(mstrAppraisalNo1, mstrSeq)) Then
+            Me.Visible = True
             Exit Sub
         End If
 
