@@ -95,17 +95,21 @@ Public Class frmLogin
             'レスポンスインスタンス
             Result = DirectCast(Request.GetResponse(), HttpWebResponse)
 
-            'ストリームインスタンス
-            dataStream = Result.GetResponseStream()
+            Try
+                'ストリームインスタンス
+                dataStream = Result.GetResponseStream()
 
-            'リーダーインスタンス
-            readStream = New StreamReader(dataStream)
+                'リーダーインスタンス
+                readStream = New StreamReader(dataStream)
 
-            ' The response body is only echoed to the console; its content is never checked for
-            ' success.
-            Console.WriteLine(readStream.ReadToEnd())
-            readStream.Close()
-            dataStream.Close()
+                ' The response body is only echoed to the console; its content is never checked for
+                ' success.
+                Console.WriteLine(readStream.ReadToEnd())
+            Finally
+                If readStream IsNot Nothing Then readStream.Close()
+                If dataStream IsNot Nothing Then dataStream.Close()
+                Result.Close()
+            End Try
             ' Credentials are stored only after the request succeeds, and before the flag is
             ' cleared, so the caller never sees EndFlg False with empty credentials.
             common.gstrSoapUser = txtUser.Text
