@@ -170,6 +170,8 @@ Public Class clsNmain300
                 Loop
             Else
                 MsgBox(mobjDbConnection.ErrMsg, MsgBoxStyle.Critical)
+                mobjDbConnection.dbClose()
+                Exit Function
             End If
 
             ' データベースクローズ
@@ -231,6 +233,8 @@ Public Class clsNmain300
                 Loop
             Else
                 MsgBox(mobjDbConnection.ErrMsg, MsgBoxStyle.Critical)
+                mobjDbConnection.dbClose()
+                Exit Function
             End If
 
             ' データベースクローズ
