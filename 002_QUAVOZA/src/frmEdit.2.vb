@@ -407,7 +407,9 @@ Partial Public Class frmEdit
         Dim objDeleteConfirm As New frmDeleteConfirm
 
         ' Only a No answer cancels the delete.
-        If objDeleteConfirm.ShowDialog = DialogResult.No Then
+        Dim objAnswer As DialogResult = objDeleteConfirm.ShowDialog
+        objDeleteConfirm.Dispose()
+        If objAnswer = DialogResult.No Then
             Exit Sub
         End If
 

@@ -186,6 +186,7 @@ Public Class frmTop
         If objConfig.ReturnFlg Then
             Call Me.Disp()
         End If
+        objConfig.Dispose()
         objConfig = Nothing
 
         Me.TopMost = True
