@@ -67,16 +67,23 @@ Public Class MasterScreenTests
         objDoctor.txtName.Text = "春子"
         objDoctor.btnUpdate.PerformClick()
 
+        ' A delete in edit mode leaves edit mode: the next entry is added, and the doctor that
+        ' moves up to the deleted row keeps its name.
         SelectRow(objDoctor.grdList, 0)
+        objDoctor.btnEdit.PerformClick()
         objDoctor.btnDelete.PerformClick()
         Assert.Equal({"削除されますが、よろしいですか？"}, Messages)
+        objDoctor.txtSurname.Text = "田中"
+        objDoctor.txtName.Text = "次郎"
+        objDoctor.btnUpdate.PerformClick()
 
         Dim objDoctors As New clsDoctor
         Assert.True(objDoctors.selectData(""))
-        Assert.Equal(2, objDoctors.ItemsCount)
+        Assert.Equal(3, objDoctors.ItemsCount)
         Assert.Equal("002", objDoctors.Items(0).strCode)
         Assert.Equal("春子", objDoctors.Items(0).strName)
-        Assert.Equal("004", objDoctors.getMaxCode())
+        Assert.Equal("次郎", objDoctors.Items(2).strName)
+        Assert.Equal("005", objDoctors.getMaxCode())
 
         SelectRow(objDoctor.grdList, 1)
         objDoctor.btnSelect.PerformClick()
