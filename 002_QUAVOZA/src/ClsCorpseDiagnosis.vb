@@ -1413,13 +1413,15 @@ Friend Class clsCorpseDiagnosis
                 End If
 
                 '   診断年月日
-                If Format(CInt(xmlRoot.GetElementsByTagName("diagnosis_date").Item(0).InnerText), "0000/00/00").IndexOf(strSearchText) >= 0 Then
+                strInputVal = xmlRoot.GetElementsByTagName("diagnosis_date").Item(0).InnerText
+                If strInputVal.Length > 0 AndAlso Format(CInt(strInputVal), "0000/00/00").IndexOf(strSearchText) >= 0 Then
                     blnFound = True
                     Return blnFound
                 End If
 
                 '   発行年月日
-                If Format(CInt(xmlRoot.GetElementsByTagName("print_date").Item(0).InnerText), "0000/00/00").IndexOf(strSearchText) >= 0 Then
+                strInputVal = xmlRoot.GetElementsByTagName("print_date").Item(0).InnerText
+                If strInputVal.Length > 0 AndAlso Format(CInt(strInputVal), "0000/00/00").IndexOf(strSearchText) >= 0 Then
                     blnFound = True
                     Return blnFound
                 End If

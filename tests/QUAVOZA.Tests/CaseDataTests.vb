@@ -29,7 +29,8 @@ Public Class CaseDataTests
         objCases.saveCorpseDiagnosisData(NewCase("000001", "0001", False, "person_name", "山田"))
         objCases.saveCorpseDiagnosisData(NewCase("000001", "0002", False, "person_name", "山田"))
         objCases.saveCorpseDiagnosisData(NewCase("000002", "0001", False, "person_name", "佐藤"))
-        objCases.saveCorpseDiagnosisData(NewCase("000003", "0000", True, "person_name", "鈴木"))
+        ' A temporary case may be saved before either date is entered.
+        objCases.saveCorpseDiagnosisData(NewCase("000003", "0000", True, "person_name", "鈴木", "diagnosis_date", "", "print_date", ""))
 
         Assert.Equal({"000002-0001", "000001-0002"}, Listed("", False, False, "1"))
         Assert.Equal({"000001-0002", "000002-0001"}, Listed("", False, False, "2"))
