@@ -67,10 +67,10 @@ Partial Public Class frmEdit
     ''' <param name="westdate"></param>
     ''' <returns>西暦文字列</returns>
     ''' <remarks></remarks>
-    Private Function JapaneseToWesternDate(ByVal westdate As DateTime) As String
+    Private Function JapaneseToWesternDate(ByVal westdate As String) As String
         Dim dateculture As New CultureInfo("ja-JP")
         dateculture.DateTimeFormat.Calendar = New JapaneseCalendar()
-        JapaneseToWesternDate = DateTime.ParseExact(westdate, "ggyy年MM月dd", dateculture)
+        JapaneseToWesternDate = DateTime.ParseExact(westdate, "ggyy年MM月dd日", dateculture)
     End Function
 #End Region
 
