@@ -310,7 +310,7 @@ Public Class frmTop
                     End Select
 
                     '死亡した月
-                    strDeadMonth = objCurrentData.strDiagnosisDate.Substring(4, 2)
+                    strDeadMonth = Mid(objCurrentData.strDiagnosisDate, 5, 2)
 
                     '性別と年齢
                     strPostDeadTime = ""

@@ -23,7 +23,8 @@ Public Class ExcelTests
 
         objCases.saveCorpseDiagnosisData(NewCase("000001", "0001", False, "appraisal_type", "1", "person_sex", "1", "judge_dead_cause", "溺死", "icd_code1", "T751", "dead_cause_type", "4"))
         objCases.saveCorpseDiagnosisData(NewCase("000002", "0001", False, "appraisal_type", "2", "person_sex", "2", "dead_cause_type", "01"))
-        objCases.saveCorpseDiagnosisData(NewCase("000003", "0001", False, "appraisal_type", "4", "dead_cause_type", "12"))
+        ' Import leaves the diagnosis date of a confirmed case empty when it can't read it.
+        objCases.saveCorpseDiagnosisData(NewCase("000003", "0001", False, "appraisal_type", "4", "dead_cause_type", "12", "diagnosis_date", ""))
         OnFileDialog(mstrSaved)
         objTop.btnWriteExcel.PerformClick()
         OnFileDialog(Nothing)
@@ -35,8 +36,8 @@ Public Class ExcelTests
         Dim objSheet = objBook.GetSheetAt(0)
         Assert.Equal("鑑定区分", objSheet.GetRow(0).GetCell(0).StringCellValue)
         Assert.Equal(3, objSheet.LastRowNum)
-        Dim objRows = Enumerable.Range(1, 3).Select(Function(i) String.Join(",", {0, 1, 2, 6, 7, 8, 10}.Select(Function(c) objSheet.GetRow(i).GetCell(c).ToString()))).ToList()
-        Assert.Equal({"検案,001,000003,,,,12　不詳の死", "行政,001,000002,女,,, 1　病死および自然死", "司法,001,000001,男,溺死,T751, 4　溺水"}, objRows)
+        Dim objRows = Enumerable.Range(1, 3).Select(Function(i) String.Join(",", {0, 1, 2, 3, 6, 7, 8, 10}.Select(Function(c) objSheet.GetRow(i).GetCell(c).ToString()))).ToList()
+        Assert.Equal({"検案,001,000003,,,,,12　不詳の死", "行政,001,000002,12,女,,, 1　病死および自然死", "司法,001,000001,12,男,溺死,T751, 4　溺水"}, objRows)
         Assert.True(objBook.IsSheetHidden(1) AndAlso objBook.IsSheetHidden(2) AndAlso objBook.IsSheetHidden(3))
         Assert.False(objBook.IsSheetHidden(0))
     End Sub
