@@ -786,6 +786,8 @@ Public Class frmTop
 
                     '医師情報取得
                     strDoctorName = Split(strCsvOdmData(72), "　")
+                    ' A name without a full-width space is a surname with an empty given name.
+                    If strDoctorName.Length = 1 Then strDoctorName = {strDoctorName(0), ""}
                     objDoctor = New clsDoctor
                     strDoctorCode = ""
                     ' An existing doctor is reused by name. A missing one is registered, and its
@@ -1932,6 +1934,7 @@ Public Class frmTop
 
         '医師情報
         strDoctor = Split(strData(72), "　")
+        If strDoctor.Length = 1 Then strDoctor = {strDoctor(0), ""}
 
         'ファイル内部ID
         strOdmDatas(1) = strData(72)

@@ -129,13 +129,14 @@ Public Class ExcelTests
         Dim objTemporary As String() = objRows.First(Function(objRow) objRow(1) = "000003")
         objConfirmed(1) = "100001"
         objTemporary(1) = "100002"
-        objTemporary(72) = "新規　医師"
+        ' A name without a full-width space is a surname alone.
+        objConfirmed(72) = "新規医師"
         objConfirmed(18) = "自宅の浴室"
         objConfirmed(19) = "1"
         Dim objTop As frmTop = Import({objRows(0), objConfirmed, objTemporary})
         Assert.Equal({"過去データの取り込みを行いますか？", "過去データの取り込みが完了しました。"}, Messages)
-        Assert.Equal({"100001,0001,0,001,E00100000003", "100002,0000,1,002,"}, Sql("SELECT appraisal_no1 || ',' || seq || ',' || temporary_flg || ',' || doctor_code || ',' || odm_send_number AS v FROM corpse_diagnosis WHERE appraisal_no1 LIKE '1%' ORDER BY appraisal_no1"))
-        Assert.Equal({"新規"}, Sql("SELECT surname AS v FROM doctor WHERE code = '002'"))
+        Assert.Equal({"100001,0001,0,002,E00100000003", "100002,0000,1,001,"}, Sql("SELECT appraisal_no1 || ',' || seq || ',' || temporary_flg || ',' || doctor_code || ',' || odm_send_number AS v FROM corpse_diagnosis WHERE appraisal_no1 LIKE '1%' ORDER BY appraisal_no1"))
+        Assert.Equal({"新規医師,"}, Sql("SELECT surname || ',' || name AS v FROM doctor WHERE code = '002'"))
         Dim objCases As New clsCorpseDiagnosis
         objCases.selectData("100001", "0001")
         Assert.Equal("氏名000001", objCases.Items(0).xmlInputData.strPersonName)
